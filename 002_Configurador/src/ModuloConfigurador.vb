@@ -28,6 +28,11 @@ Module ModuloConfigurador
         Try
             ' The connection string names no database because the database may not exist yet.
             cnnMySql.Open()
+            bconexionExitosa = True
+            ' The settings that worked are where Cliente and Monitor read them in their Main.
+            SaveSetting("CiberControl 2k5", "Configuración", "Host", vgServidor)
+            SaveSetting("CiberControl 2k5", "Configuración", "Login", vgLogin)
+            SaveSetting("CiberControl 2k5", "Configuración", "Password", vgPassword)
         Catch objError As MySqlException
             MessageBox.Show(objError.Message.ToString, "Cibercontrol 2k5")
             bconexionExitosa = False
@@ -64,7 +69,7 @@ Module ModuloConfigurador
 
             ' Commands 7 to 13 use bare table names, so a database must be selected first. This
             ' call also needs command 1 to have created that database.
-            cnnMySql.ChangeDatabase("Cibercontrol_2k5")
+            cnnMySql.ChangeDatabase("CiberControl_2k5")
             valorgenerado = cmdComando7.ExecuteNonQuery()
             valorgenerado = cmdComando8.ExecuteNonQuery()
             valorgenerado = cmdComando9.ExecuteNonQuery()
@@ -88,16 +93,16 @@ Module ModuloConfigurador
     Private Comando5 As String = "DROP TABLE IF EXISTS `CiberControl_2k5`.`parametros`;"
     Private Comando6 As String = "DROP TABLE IF EXISTS `CiberControl_2k5`.`usuarios`;"
     '
-    Private Comando7 As String = "CREATE TABLE `bitacora` (`sEquipo` varchar(100) NOT NULL default '',`ID` varchar(100) NOT NULL default '',`sFecha` varchar(100) NOT NULL default '',`sInicio` varchar(100) NOT NULL default '',`sFin` varchar(100) NOT NULL default '',`nTotal` decimal(10,0) NOT NULL default '0',`sStatus` varchar(100) NOT NULL default '0',`sNick` varchar(100) NOT NULL default '',`nDefinido` decimal(10,0) NOT NULL default '0',PRIMARY KEY  (`ID`)) TYPE=MyISAM;"
-    Private Comando8 As String = "CREATE TABLE `cobro` (`ID` varchar(100) NOT NULL default '',`sTiempo` varchar(100) NOT NULL default '',`nTotal` decimal(10,0) NOT NULL default '0',`cReanudarRenta` varchar(100) NOT NULL default '',PRIMARY KEY  (`ID`)) TYPE=MyISAM;"
-    Private Comando9 As String = "CREATE TABLE `equipos` (`sEquipo` varchar(100) NOT NULL default '',`sIP` varchar(100) default '',`ID` varchar(100) default '',`cConectado` varchar(100) default '',`cEstado` varchar(100) default '',`cCambioEquipo` varchar(100) default '',`cCambio` varchar(100) default '',`cOrden` varchar(100) default '',PRIMARY KEY  (`sEquipo`)) TYPE=MyISAM;"
+    Private Comando7 As String = "CREATE TABLE `bitacora` (`sEquipo` varchar(100) NOT NULL default '',`ID` varchar(100) NOT NULL default '',`sFecha` varchar(100) NOT NULL default '',`sInicio` varchar(100) NOT NULL default '',`sFin` varchar(100) NOT NULL default '',`nTotal` decimal(10,0) NOT NULL default '0',`sStatus` varchar(100) NOT NULL default '0',`sNick` varchar(100) NOT NULL default '',`nDefinido` decimal(10,0) NOT NULL default '0',PRIMARY KEY  (`ID`)) ENGINE=MyISAM;"
+    Private Comando8 As String = "CREATE TABLE `cobro` (`ID` varchar(100) NOT NULL default '',`sTiempo` varchar(100) NOT NULL default '',`nTotal` decimal(10,0) NOT NULL default '0',`cReanudarRenta` varchar(100) NOT NULL default '',PRIMARY KEY  (`ID`)) ENGINE=MyISAM;"
+    Private Comando9 As String = "CREATE TABLE `equipos` (`sEquipo` varchar(100) NOT NULL default '',`sIP` varchar(100) default '',`ID` varchar(100) default '',`cConectado` varchar(100) default '',`cEstado` varchar(100) default '',`cCambioEquipo` varchar(100) default '',`cCambio` varchar(100) default '',`cOrden` varchar(100) default '',PRIMARY KEY  (`sEquipo`)) ENGINE=MyISAM;"
     ''' <summary>
     ''' decimal(10,0) keeps no fractions, so a price of 6.5 is stored as 7. This table has no key,
     ''' but it is dropped and recreated on each run, so it ends with exactly the one row from
     ''' Comando13.
     ''' </summary>
-    Private Comando10 As String = "CREATE TABLE `parametros` (`nPrecio` decimal(10,0) NOT NULL default '0',`nTolerancia` decimal(10,0) NOT NULL default '0',`cPasswordAdministrador` varchar(100) NOT NULL default '') TYPE=MyISAM;"
-    Private Comando11 As String = "CREATE TABLE `usuarios` (`nick` varchar(100) NOT NULL default '',`contraseña` varchar(100) NOT NULL default '',`nombre` varchar(100) NOT NULL default '',`tiempo_acumulado` varchar(100) NOT NULL default '',`email` varchar(50) NOT NULL default '',`ultimo_acceso` varchar(100) NOT NULL default '',`debe` decimal(10,0) NOT NULL default '0',PRIMARY KEY  (`nick`)) TYPE=MyISAM;"
+    Private Comando10 As String = "CREATE TABLE `parametros` (`nPrecio` decimal(10,0) NOT NULL default '0',`nTolerancia` decimal(10,0) NOT NULL default '0',`cPasswordAdministrador` varchar(100) NOT NULL default '') ENGINE=MyISAM;"
+    Private Comando11 As String = "CREATE TABLE `usuarios` (`nick` varchar(100) NOT NULL default '',`contraseña` varchar(100) NOT NULL default '',`nombre` varchar(100) NOT NULL default '',`tiempo_acumulado` varchar(100) NOT NULL default '',`email` varchar(50) NOT NULL default '',`ultimo_acceso` varchar(100) NOT NULL default '',`debe` decimal(10,0) NOT NULL default '0',PRIMARY KEY  (`nick`)) ENGINE=MyISAM;"
     ''' <summary>
     ''' Default general-public account 'pg', with debe set to 1.
     ''' </summary>
