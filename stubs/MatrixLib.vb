@@ -15,6 +15,7 @@ Namespace MatrixLib
         ' Each character takes 6 dot columns (5 and a gap) and the line 8 dot rows.
         Private Const Columnas As Integer = 6
         Private Const Renglones As Integer = 8
+        Private Const Escala As Integer = 4
         Private vlCaracteres As Integer = 18
         Private vlApagado As Color = SystemColors.InactiveCaption
         Private vlEncendido As Color = SystemColors.ActiveCaption
@@ -44,15 +45,13 @@ Namespace MatrixLib
             Invalidate()
         End Sub
 
-        ''' <summary>Renders the text once into a one-bit dot map that OnPaint lights up.</summary>
+        ''' <summary>Renders the text once, Escala times finer than the dots, for OnPaint to sample.</summary>
         Public Sub SetText(ByVal texto As String)
-            Dim ancho As Integer = Math.Max(1, texto.Length) * Columnas
-            Dim mapa As New Bitmap(ancho, Renglones)
-            Using g As Graphics = Graphics.FromImage(mapa), letra As New Font(FontFamily.GenericMonospace, 7, GraphicsUnit.Pixel)
+            Dim mapa As New Bitmap(Math.Max(1, texto.Length) * Columnas * Escala, Renglones * Escala)
+            Using g As Graphics = Graphics.FromImage(mapa), letra As New Font(FontFamily.GenericMonospace, 9 * Escala, FontStyle.Bold, GraphicsUnit.Pixel)
                 g.Clear(Color.Black)
-                g.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
                 For i As Integer = 0 To texto.Length - 1
-                    g.DrawString(texto(i), letra, Brushes.White, i * Columnas - 1, 0)
+                    g.DrawString(texto(i), letra, Brushes.White, (i * Columnas - 1) * Escala, -Escala)
                 Next
             End Using
             If vlPuntos IsNot Nothing Then vlPuntos.Dispose()
@@ -68,28 +67,33 @@ Namespace MatrixLib
             tmrScroll.Enabled = sentido <> ScrollDirection.None
         End Sub
 
+        ''' <summary>Dot columns in one round of scrolling: the text and a blank line after it.</summary>
+        Private ReadOnly Property Vuelta() As Integer
+            Get
+                Return vlPuntos.Width \ Escala + vlCaracteres * Columnas
+            End Get
+        End Property
+
         Private Sub tmrScroll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrScroll.Tick
-            Dim vuelta As Integer = vlPuntos.Width + vlCaracteres * Columnas
             Select Case Direction
                 Case ScrollDirection.Left : vlDesplazamiento += Columnas
                 Case ScrollDirection.smLeft : vlDesplazamiento += 1
                 Case ScrollDirection.smRight : vlDesplazamiento -= 1
             End Select
-            vlDesplazamiento = ((vlDesplazamiento Mod vuelta) + vuelta) Mod vuelta
+            vlDesplazamiento = ((vlDesplazamiento Mod Vuelta) + Vuelta) Mod Vuelta
             Invalidate()
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             e.Graphics.Clear(BackColor)
             Dim lado As Single = Math.Min(CSng(Width) / (vlCaracteres * Columnas), CSng(Height) / Renglones)
-            Dim vuelta As Integer = vlPuntos.Width + vlCaracteres * Columnas
             Using apagado As New SolidBrush(vlApagado), encendido As New SolidBrush(vlEncendido)
                 For x As Integer = 0 To vlCaracteres * Columnas - 1
                     ' Scrolling text leaves by one side and comes back in by the other.
-                    Dim columna As Integer = (x + vlDesplazamiento) Mod vuelta
+                    Dim columna As Integer = (x + vlDesplazamiento) Mod Vuelta
                     For y As Integer = 0 To Renglones - 1
-                        Dim luz As Boolean = columna < vlPuntos.Width AndAlso vlPuntos.GetPixel(columna, y).G > 127
-                        e.Graphics.FillEllipse(If(luz, encendido, apagado), x * lado, y * lado, lado * 0.8F, lado * 0.8F)
+                        Dim luz As Boolean = columna * Escala < vlPuntos.Width AndAlso vlPuntos.GetPixel(columna * Escala + Escala \ 2, y * Escala + Escala \ 2).G > 127
+                        e.Graphics.FillRectangle(If(luz, encendido, apagado), x * lado, y * lado, lado * 0.8F, lado * 0.8F)
                     Next
                 Next
             End Using

@@ -13,6 +13,7 @@ Module Ayudas
     Public Mensajes As New List(Of String)
     Private WithEvents tmrDialogos As New Timer With {.Interval = 50}
     Private vlRespuesta As DialogResult
+    Private vlPendientes As New List(Of KeyValuePair(Of String, Action(Of Form)))
 
     ''' <summary>From now on every message box that opens is answered with respuesta and its text kept.</summary>
     Public Sub Responde(ByVal respuesta As DialogResult)
@@ -21,9 +22,20 @@ Module Ayudas
         tmrDialogos.Start()
     End Sub
 
+    ''' <summary>Runs accion on the next form of that type that opens, once it shows (a modal one too).</summary>
+    Public Sub AlAbrir(ByVal tipo As String, ByVal accion As Action(Of Form))
+        vlPendientes.Add(New KeyValuePair(Of String, Action(Of Form))(tipo, accion))
+        tmrDialogos.Start()
+    End Sub
+
     Private Sub tmrDialogos_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDialogos.Tick
         For Each forma As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If forma.GetType().Name = "MessageBoxForm" AndAlso forma.Visible Then
+            Dim pendiente As Integer = vlPendientes.FindIndex(Function(p) p.Key = forma.GetType().Name)
+            If pendiente >= 0 AndAlso forma.Visible Then
+                Dim accion As Action(Of Form) = vlPendientes(pendiente).Value
+                vlPendientes.RemoveAt(pendiente)
+                accion(forma)
+            ElseIf forma.GetType().Name = "MessageBoxForm" AndAlso forma.Visible Then
                 Mensajes.Add(CStr(forma.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(forma)))
                 forma.DialogResult = vlRespuesta
             End If

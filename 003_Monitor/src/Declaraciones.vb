@@ -47,7 +47,7 @@ Module Declaraciones
 
     Public bconexionExitosa As Boolean = True
     ''' <summary>
-    ''' Returns only with cnnMySql open. On a MySqlException it shows the error and opens frmConfig
+    ''' Returns only with cnnMySql open. On a MySqlException it shows the error and opens frmConfigurador
     ''' so the server settings can be changed, then End stops the application.
     ''' </summary>
     Public Sub Conecta()
@@ -64,7 +64,7 @@ Module Declaraciones
 
             MessageBox.Show(ex.Message.ToString & vbCrLf & "Verifique datos del servidor y Reinicie CiberControl 2k5", "Cibercontrol 2k5")
 
-            Dim Frm As New frmConfig
+            Dim Frm As New Configurador.frmConfigurador
             Frm.ShowDialog()
             End
         End Try

@@ -19,6 +19,7 @@ Partial Public Class frmClientes
 		dtUsuario = db_Usuario.DevuelveDataSet("usuarios", "", "")
 		BindCampos()
 		BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
+		SetStatus()
 		BloqueaTextos()
 	End Sub
 	
@@ -68,18 +69,22 @@ Partial Public Class frmClientes
 	
 	Private Sub btnPrimero_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrimero.Click
 		BindingManager.Position = 0
+		SetStatus()
 	End Sub
 	
 	Private Sub btnSiguiente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSiguiente.Click
 		BindingManager.Position = BindingManager.Position + 1
+		SetStatus()
 	End Sub
 	
 	Private Sub btnAnterior_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
 		BindingManager.Position = BindingManager.Position - 1
+		SetStatus()
 	End Sub
 	
 	Private Sub btnUltimo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUltimo.Click
 		BindingManager.Position = BindingManager.Count - 1
+		SetStatus()
 	End Sub
 	
 	Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
@@ -151,6 +156,7 @@ Partial Public Class frmClientes
 			BindCampos()
 			BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
 			BindingManager.Position = 0
+			SetStatus()
 		End If
 	End Sub
 	
@@ -161,6 +167,7 @@ Partial Public Class frmClientes
 			BindCampos()
 			BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
 			BindingManager.Position = 0
+			SetStatus()
 		End If
 	End Sub
 	
@@ -171,6 +178,7 @@ Partial Public Class frmClientes
 			BindCampos()
 			BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
 			BindingManager.Position = 0
+			SetStatus()
 		End If
 	End Sub
 	
@@ -181,6 +189,7 @@ Partial Public Class frmClientes
 			BindCampos()
 			BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
 			BindingManager.Position = 0
+			SetStatus()
 		End If
 	End Sub
 	
@@ -191,6 +200,7 @@ Partial Public Class frmClientes
 			BindCampos()
 			BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
 			BindingManager.Position = 0
+			SetStatus()
 		End If
 	End Sub
 	
@@ -201,9 +211,12 @@ Partial Public Class frmClientes
             BindCampos()
             BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
             BindingManager.Position = 0
+            SetStatus()
         End If
     End Sub
 	Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
+		' Unbound, the new customer's fields do not overwrite the record on screen.
+		UnBindCampos()
 		BloqueaBotones()
 		DesbloqueaTextos()
 		LimpiaTextos()
@@ -254,6 +267,7 @@ Partial Public Class frmClientes
                 BindCampos()
                 BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
                 BindingManager.Position = (BindingManager.Count - 1)
+                SetStatus()
                 DesbloqueaBotones()
                 BloqueaTextos()
                 btnCancela.Visible = False
@@ -284,6 +298,7 @@ Partial Public Class frmClientes
                 BindCampos()
                 BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
                 BindingManager.Position = vlrow
+                SetStatus()
                 DesbloqueaBotones()
                 BloqueaTextos()
                 btnCancela.Visible = False
@@ -303,8 +318,10 @@ Partial Public Class frmClientes
         BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
         If bolNuevo = True Then
             BindingManager.Position = (BindingManager.Count - 1)
+            SetStatus()
         Else
             BindingManager.Position = vlrow
+            SetStatus()
         End If
         DesbloqueaBotones()
         BloqueaTextos()
@@ -351,6 +368,7 @@ Partial Public Class frmClientes
             BindCampos()
             BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
             BindingManager.Position = 0
+            SetStatus()
         Else
             Exit Sub
         End If

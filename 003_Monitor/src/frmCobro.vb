@@ -90,7 +90,7 @@ Public Class frmCobro
 
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         vgRealizaCobro = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 #Region " liquidar "
@@ -123,7 +123,8 @@ Public Class frmCobro
 
         ' vgRealizaCobro tells the caller whether the session was settled.
         vgRealizaCobro = True
-        Me.Dispose()
+        ' Close ends ShowDialog; plCobra disposes the form.
+        Me.Close()
     End Sub
 #End Region
 

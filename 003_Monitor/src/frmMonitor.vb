@@ -166,7 +166,7 @@ Public Class frmMonitor
 
         End If
     End Sub
-    Private Sub btnPG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPG.Click
+    Private Sub btnPG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPG.Click, MenuItem1.Click
         ' Needs a selected machine. plMenus enables this button only for free machines or an empty
         ' panel.
         dtEquipos = db_Equipos.DevuelveDataSet("equipos", "sequipo='" & plEscapa(lvwEquipos.SelectedItems(0).Text) & "'", "")
