@@ -53,6 +53,8 @@ Public Class MonitorTests
         otra.Show()
         Dim iconos = Campo(Of ListView)(otra, "lvwEquipos").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & "=" & i.ImageIndex)
         Assert.Equal({"PC1=0", "PC2=1", "PC3=1", "PC4=3"}, iconos)
+        otra.AgregaEquipos()
+        Assert.Equal(4, Campo(Of ListView)(otra, "lvwEquipos").Items.Count)
         Assert.Equal(4, Campo(Of ImageList)(otra, "imgEquipos").Images.Count)
         otra.Dispose()
     End Sub

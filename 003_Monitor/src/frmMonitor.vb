@@ -198,6 +198,8 @@ Public Class frmMonitor
 #Region "Funciones"
     Public Sub AgregaEquipos()
         Dim vlCiclo As Integer
+        ' The list is rebuilt whole, so a machine added since the last call is not listed twice.
+        lvwEquipos.Items.Clear()
         dtEquipos = db_Equipos.DevuelveDataSet("equipos", "", "")
         vlCiclo = 0
         Do
