@@ -45,7 +45,7 @@ Namespace MatrixLib
             Invalidate()
         End Sub
 
-        ''' <summary>Renders the text once, Escala times finer than the dots, for OnPaint to sample.</summary>
+        ''' <summary>Shows the text: renders it once, Escala times finer than the dots, for OnPaint to sample.</summary>
         Public Sub SetText(ByVal texto As String)
             Dim mapa As New Bitmap(Math.Max(1, texto.Length) * Columnas * Escala, Renglones * Escala)
             Using g As Graphics = Graphics.FromImage(mapa), letra As New Font(FontFamily.GenericMonospace, 9 * Escala, FontStyle.Bold, GraphicsUnit.Pixel)
@@ -57,6 +57,7 @@ Namespace MatrixLib
             If vlPuntos IsNot Nothing Then vlPuntos.Dispose()
             vlPuntos = mapa
             vlDesplazamiento = 0
+            MyBase.Text = texto
             Invalidate()
         End Sub
 

@@ -13,6 +13,7 @@ Module Modulo_Main
         vgDataBase = "CiberControl_2k5"
         vgLogin = GetSetting("CiberControl 2k5", "Configuración", "Login", "")
         vgPassword = GetSetting("CiberControl 2k5", "Configuración", "Password", "")
+        vgMuestra = CBool(GetSetting("CiberControl 2k5", "Configuración", "Muestra", "False"))
 
         Conecta()
 

@@ -448,7 +448,6 @@ Errores:
                     Me.Height = 264
                     Me.Opacity = 1
 
-                    vgUsuario = ""
                     vgID = ""
                     vgInicio = New Date
                     vgFin = New Date
@@ -481,6 +480,7 @@ Errores:
                     s.WriteLine("   ")
                     s.Close()
                     b.Close()
+                    vgUsuario = ""
                 Else
                     'VERIFICA SI LA CUENTA FUE CANCELADA POR EL SERVIDOR (OFICINA) DE MANERA FORZOSA
                     ' YA QUE EL USUARIO ES INCAPAZ DE HACERLO, SOLO EL ADMINISTRADOR Y EL SERVIDOR PUEDEN
@@ -752,7 +752,8 @@ Errores:
 
     Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
         Keyboard.UnhookKeyboard()
-        Application.Exit()
+        ' End, not Application.Exit: Exit raises Closing, which this form always cancels.
+        End
     End Sub
 
 End Class
