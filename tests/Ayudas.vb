@@ -81,4 +81,14 @@ Module Ayudas
         Configurador.ModuloConfigurador.vgPassword = Contraseña
         Configurador.ModuloConfigurador.Conecta()
     End Sub
+
+    ''' <summary>A fresh database, with the Monitor connected to it as its Main does.</summary>
+    Public Sub ConectaMonitor()
+        CreaBaseDeDatos()
+        Monitor.Declaraciones.vgServidor = Servidor
+        Monitor.Declaraciones.vgDataBase = "CiberControl_2k5"
+        Monitor.Declaraciones.vgLogin = Usuario
+        Monitor.Declaraciones.vgPassword = Contraseña
+        Monitor.Declaraciones.Conecta()
+    End Sub
 End Module

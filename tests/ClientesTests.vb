@@ -6,12 +6,7 @@ Public Class ClientesTests
     Private ReadOnly forma As frmClientes
 
     Public Sub New()
-        CreaBaseDeDatos()
-        Declaraciones.vgServidor = Servidor
-        Declaraciones.vgDataBase = "CiberControl_2k5"
-        Declaraciones.vgLogin = Usuario
-        Declaraciones.vgPassword = Contraseña
-        Declaraciones.Conecta()
+        ConectaMonitor()
         Consulta("INSERT INTO usuarios VALUES ('ana', '111', 'Ana Lopez', '01:00', 'ana@x.mx', '', 5)")
         forma = New frmClientes()
         forma.Show()

@@ -9,12 +9,7 @@ Public Class MonitorTests
 
     ''' <summary>A fresh database with four machines: free, occupied, ready to charge and not connected.</summary>
     Public Sub New()
-        CreaBaseDeDatos()
-        Declaraciones.vgServidor = Servidor
-        Declaraciones.vgDataBase = "CiberControl_2k5"
-        Declaraciones.vgLogin = Usuario
-        Declaraciones.vgPassword = Contraseña
-        Declaraciones.Conecta()
+        ConectaMonitor()
         Declaraciones.vgPrecioHora = 6
         Declaraciones.vgTolerancia = 4
         Consulta("INSERT INTO usuarios VALUES ('ana', '111', 'Ana Lopez', '01:00', 'ana@x.mx', '', 5)")
