@@ -318,11 +318,10 @@ Partial Public Class frmClientes
         BindingManager = Me.BindingContext.Item(dtUsuario, "usuarios")
         If bolNuevo = True Then
             BindingManager.Position = (BindingManager.Count - 1)
-            SetStatus()
         Else
             BindingManager.Position = vlrow
-            SetStatus()
         End If
+        SetStatus()
         DesbloqueaBotones()
         BloqueaTextos()
         btnCancela.Visible = False
