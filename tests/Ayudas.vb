@@ -74,6 +74,11 @@ Module Ayudas
         End Using
     End Function
 
+    ''' <summary>The first row a query gives back.</summary>
+    Public Function Fila(ByVal sql As String, ParamArray valores() As Object) As DataRow
+        Return Consulta(sql, valores).Rows(0)
+    End Function
+
     ''' <summary>Builds a fresh database through the Configurador's own Conecta.</summary>
     Public Sub CreaBaseDeDatos()
         Configurador.ModuloConfigurador.vgServidor = Servidor

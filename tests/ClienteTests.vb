@@ -52,11 +52,11 @@ Public Class ClienteTests
     End Sub
 
     Private Function Equipo_() As DataRow
-        Return Consulta("SELECT * FROM equipos WHERE sEquipo = @p0", equipo).Rows(0)
+        Return Fila("SELECT * FROM equipos WHERE sEquipo = @p0", equipo)
     End Function
 
     Private Function Sesion() As DataRow
-        Return Consulta("SELECT * FROM bitacora WHERE sEquipo = @p0", equipo).Rows(0)
+        Return Fila("SELECT * FROM bitacora WHERE sEquipo = @p0", equipo)
     End Function
 
     <Fact>

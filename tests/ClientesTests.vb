@@ -74,8 +74,8 @@ Public Class ClientesTests
         Texto("txtRepetir").Text = "abc"
         Pulsa(Campo(Of Control)(forma, "btnGraba"))
         Assert.Equal({"ana", "luis", "pg"}, Nicks())
-        Assert.Equal("Luis Perez", Consulta("SELECT nombre FROM usuarios WHERE nick = 'luis'").Rows(0)(0))
-        Assert.Equal("Público General", Consulta("SELECT nombre FROM usuarios WHERE nick = 'pg'").Rows(0)(0))
+        Assert.Equal("Luis Perez", Fila("SELECT nombre FROM usuarios WHERE nick = 'luis'")(0))
+        Assert.Equal("Público General", Fila("SELECT nombre FROM usuarios WHERE nick = 'pg'")(0))
         Assert.Equal("3 de 3", Estado())
     End Sub
 
@@ -90,7 +90,7 @@ Public Class ClientesTests
         Pulsa(Campo(Of Control)(forma, "btnModifica"))
         Texto("txtNombre").Text = "Ana Maria"
         Pulsa(Campo(Of Control)(forma, "btnGraba"))
-        Assert.Equal("Ana Maria", Consulta("SELECT nombre FROM usuarios WHERE nick = 'ana'").Rows(0)(0))
+        Assert.Equal("Ana Maria", Fila("SELECT nombre FROM usuarios WHERE nick = 'ana'")(0))
         Assert.Equal("2 de 2", Estado())
     End Sub
 

@@ -37,10 +37,6 @@ Public Class MonitorTests
         forma.plMenus(item)
     End Sub
 
-    Private Function Fila(ByVal sql As String, ParamArray valores() As Object) As DataRow
-        Return Consulta(sql, valores).Rows(0)
-    End Function
-
     <Fact>
     Public Sub Inicio_MuestraLosEquiposConSuEstadoYSoloLosPrimerosCuatro()
         Consulta("INSERT INTO equipos (sEquipo, cConectado) VALUES ('PC5', '1')")
