@@ -6,6 +6,8 @@ Namespace mkccontrols.windows.forms.control
         Inherits UserControl
 
         Private vlEncima As Boolean
+        ' The text is measured and drawn with the same flags, so it fits the place measured for it.
+        Private Const Formato As TextFormatFlags = TextFormatFlags.WordBreak Or TextFormatFlags.HorizontalCenter
 
         Public Sub New()
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
@@ -54,14 +56,14 @@ Namespace mkccontrols.windows.forms.control
                 End If
                 imagen.Dispose()
             End If
-            Dim tamaño As Size = TextRenderer.MeasureText(ButtonText, ButtonFont, area.Size, TextFormatFlags.WordBreak Or TextFormatFlags.HorizontalCenter)
+            Dim tamaño As Size = TextRenderer.MeasureText(ButtonText, ButtonFont, area.Size, Formato)
             Dim texto As New Rectangle(Coloca(area, tamaño, ButtonTextAlignment), tamaño)
             If ButtonShowShadow AndAlso Enabled Then
                 texto.Offset(1, 1)
-                TextRenderer.DrawText(e.Graphics, ButtonText, ButtonFont, texto, SystemColors.ControlDark, TextFormatFlags.WordBreak Or TextFormatFlags.HorizontalCenter)
+                TextRenderer.DrawText(e.Graphics, ButtonText, ButtonFont, texto, SystemColors.ControlDark, Formato)
                 texto.Offset(-1, -1)
             End If
-            TextRenderer.DrawText(e.Graphics, ButtonText, ButtonFont, texto, If(Enabled, ButtonForeColor, SystemColors.GrayText), TextFormatFlags.WordBreak Or TextFormatFlags.HorizontalCenter)
+            TextRenderer.DrawText(e.Graphics, ButtonText, ButtonFont, texto, If(Enabled, ButtonForeColor, SystemColors.GrayText), Formato)
             If vlEncima AndAlso Enabled Then
                 Using marco As New Pen(BorderColor)
                     e.Graphics.DrawRectangle(marco, 0, 0, Width - 1, Height - 1)
