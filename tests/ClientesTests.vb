@@ -24,11 +24,15 @@ Public Class ClientesTests
         Return Campo(Of Label)(forma, "lbStatus").Text
     End Function
 
+    ''' <summary>Types into each field in turn, the focus moving on as the user's clicks move it.</summary>
     Private Sub Escribe(ByVal usuario As String, ByVal nombre As String, ByVal contraseña As String, ByVal repetir As String)
-        Texto("txtUsuario").Text = usuario
-        Texto("txtNombre").Text = nombre
-        Texto("txtContraseña").Text = contraseña
-        Texto("txtRepetir").Text = repetir
+        Dim textos() As String = {usuario, nombre, contraseña, repetir}
+        Dim campos() As String = {"txtUsuario", "txtNombre", "txtContraseña", "txtRepetir", "txtEmail"}
+        For i As Integer = 0 To textos.Length - 1
+            Texto(campos(i)).Focus()
+            Texto(campos(i)).Text = textos(i)
+        Next
+        Texto(campos(textos.Length)).Focus()
     End Sub
 
     Private Function Nicks() As IEnumerable(Of String)
@@ -77,6 +81,19 @@ Public Class ClientesTests
         Assert.Equal("Luis Perez", Fila("SELECT nombre FROM usuarios WHERE nick = 'luis'")(0))
         Assert.Equal("Público General", Fila("SELECT nombre FROM usuarios WHERE nick = 'pg'")(0))
         Assert.Equal("3 de 3", Estado())
+
+        ' A second Nuevo, and one after a Modifica, add a row each and leave the others as they were.
+        Pulsa(Campo(Of Control)(forma, "btnNuevo"))
+        Escribe("beto", "Beto Ruiz", "222", "222")
+        Pulsa(Campo(Of Control)(forma, "btnGraba"))
+        Pulsa(Campo(Of Control)(forma, "btnModifica"))
+        Escribe("beto", "Beto Ramos", "222", "222")
+        Pulsa(Campo(Of Control)(forma, "btnGraba"))
+        Pulsa(Campo(Of Control)(forma, "btnNuevo"))
+        Escribe("caro", "Caro Diaz", "333", "333")
+        Pulsa(Campo(Of Control)(forma, "btnGraba"))
+        Assert.Equal({"Ana Lopez", "Beto Ramos", "Caro Diaz", "Luis Perez", "Público General"},
+                     Consulta("SELECT nombre FROM usuarios ORDER BY nick").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
     End Sub
 
     <Fact>

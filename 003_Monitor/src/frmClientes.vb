@@ -215,7 +215,9 @@ Partial Public Class frmClientes
         End If
     End Sub
 	Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
-		' Unbound, the new customer's fields do not overwrite the record on screen.
+		' Mono leaves cleared bindings hooked to the fields: with their manager suspended, the new
+		' customer's fields write nothing into the record on screen.
+		BindingManager.SuspendBinding()
 		UnBindCampos()
 		BloqueaBotones()
 		DesbloqueaTextos()
