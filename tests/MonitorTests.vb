@@ -140,6 +140,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub CambiarEquipo_MueveLaSesionAlEquipoLibre()
         Selecciona("PC2")
+        Dim ancho As Integer = forma.Width
         Pulsa(Campo(Of Control)(forma, "btnCambiar"))
         Dim cambio As ListView = Campo(Of ListView)(forma, "lvwCambio")
         Assert.Equal({"PC1"}, cambio.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
@@ -158,6 +159,7 @@ Public Class MonitorTests
         Dim nuevo As DataRow = Fila("SELECT * FROM equipos WHERE sEquipo = 'PC1'")
         Assert.Equal({"S2", "O", "R"}, {nuevo("ID"), nuevo("cEstado"), nuevo("cOrden")})
         Assert.Equal("PC1", Fila("SELECT sEquipo FROM bitacora WHERE ID = 'S2'")(0))
+        Assert.Equal(ancho, forma.Width)
     End Sub
 
     <Fact>

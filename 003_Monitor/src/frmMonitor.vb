@@ -141,7 +141,7 @@ Public Class frmMonitor
                 Dim vlsize As Integer
                 ' Shrinking back to 336 hides lvwCambio again.
                 For vlsize = 408 To 336 Step -1
-                    Me.Size = New System.Drawing.Size(440, vlsize)
+                    Me.Size = New System.Drawing.Size(Me.Width, vlsize)
                 Next
 
                 vlCambio = ""
@@ -491,7 +491,7 @@ Public Class frmMonitor
             ' lvwCambio sits at y 304, below the 304-pixel client area. Growing the form to 408
             ' brings it into view.
             For vlsize = 336 To 408 Step 1
-                Me.Size = New System.Drawing.Size(440, vlsize)
+                Me.Size = New System.Drawing.Size(Me.Width, vlsize)
             Next
         Else
             vlCambio = ""
