@@ -170,6 +170,14 @@ Public Class ClienteTests
         Assert.Equal(inicio, Control("lblInicio").Text)
         Tic()
         Assert.Matches("^00;40;0\d     \$5\.00$", Control("lcdControl").Text)
+
+        ' Charged, the received session's log line names its user.
+        Pulsa(Control("btnTerminar"))
+        Tic()
+        Consulta("UPDATE bitacora SET sStatus = 'L'")
+        Consulta("UPDATE equipos SET ID = ' ', cEstado = 'L'")
+        Tic()
+        Assert.Contains("Cerró Sesión: pg" & Environment.NewLine, IO.File.ReadAllText(vgArchivoLog))
     End Sub
 
     <Fact>

@@ -647,7 +647,8 @@ Errores:
                 'Sesion Recuperada
                 lcdStatus.SetText("Sesion Recibida")
 
-                dtUsuario = db_Usuario.DevuelveDataSet("usuarios", "nick='" & plTextoFiltro(db_Bitacora.DevuelveDataSet("bitacora", "id='" & plTextoFiltro(vgID) & "'").Tables("bitacora").Rows(0).Item("snick")) & "'")
+                vgUsuario = db_Bitacora.DevuelveDataSet("bitacora", "id='" & plTextoFiltro(vgID) & "'").Tables("bitacora").Rows(0).Item("snick")
+                dtUsuario = db_Usuario.DevuelveDataSet("usuarios", "nick='" & plTextoFiltro(vgUsuario) & "'")
                 Registro = dtUsuario.Tables("usuarios").Rows(0)
                 txtUsuario.Text = Registro.Item("nick")
                 txtContraseña.Text = Registro.Item("CONTRASEÑA")
