@@ -28,6 +28,9 @@ Partial Public Class frmClientes
 	End Sub
 	
 	Sub UnBindCampos()
+		' Mono leaves cleared bindings hooked to the fields: with their manager suspended, they
+		' write nothing more into its records.
+		BindingManager.SuspendBinding()
 		txtUsuario.DataBindings.Clear()
 		txtNombre.DataBindings.Clear()
 		txtEmail.DataBindings.Clear()
@@ -215,9 +218,7 @@ Partial Public Class frmClientes
         End If
     End Sub
 	Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
-		' Mono leaves cleared bindings hooked to the fields: with their manager suspended, the new
-		' customer's fields write nothing into the record on screen.
-		BindingManager.SuspendBinding()
+		' Unbound, the new customer's fields do not overwrite the record on screen.
 		UnBindCampos()
 		BloqueaBotones()
 		DesbloqueaTextos()
