@@ -30,6 +30,10 @@ Namespace ByteFX.Data.MySqlClient
             Traduce(Sub() Conexion.ChangeDatabase(database))
         End Sub
 
+        Public Sub Close()
+            Conexion.Close()
+        End Sub
+
         ''' <summary>Runs a call on the server, turning its errors into this provider's MySqlException.</summary>
         Friend Shared Sub Traduce(ByVal llamada As Action)
             Try

@@ -23,6 +23,8 @@ Module ModuloConfigurador
     ''' </summary>
     Public Sub Conecta()
         '----------------- Establecer Conexión con la Base de Datos ---------
+        ' The connection of an earlier run is closed before a new one replaces it.
+        cnnMySql.Close()
         cnnMySql = New MySqlConnection("Data Source=" & vgServidor & ";User Id=" & vgLogin & ";Password=" & vgPassword & ";")
         'Abrir la conexión con la Base de Datos
         Try
