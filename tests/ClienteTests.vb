@@ -94,8 +94,19 @@ Public Class ClienteTests
 
     <Fact>
     Public Sub Iniciar_AbreLaSesionYDesbloquea()
+        ' A second machine, logging in within the same second, keeps a log row of its own.
+        Declaraciones.vgNombre_Equipo = "otra"
+        Abre()
+        Dim otra As frmCiberControl = forma
+        Declaraciones.vgNombre_Equipo = equipo
         Abre()
         Entra("ana", "111")
+        Declaraciones.vgNombre_Equipo = "otra"
+        Campo(Of Control)(otra, "txtUsuario").Text = "pg"
+        Campo(Of Control)(otra, "txtContraseña").Text = "654321"
+        Pulsa(Campo(Of Control)(otra, "btnIniciar"))
+        otra.Dispose()
+        Assert.Equal(2, Consulta("SELECT * FROM equipos e JOIN bitacora b ON b.ID = e.ID AND b.sEquipo = e.sEquipo").Rows.Count)
         Dim fila As DataRow = Sesion()
         Assert.Equal({"A", "ana"}, {fila("sStatus"), fila("sNick")})
         Assert.Equal({fila("ID"), "O"}, {Equipo_()("ID"), Equipo_()("cEstado")})
@@ -113,6 +124,10 @@ Public Class ClienteTests
         Consulta("UPDATE bitacora SET sInicio = @p0", Date.Now.AddMinutes(-80).ToString())
         Tic()
         Assert.Matches("^01;20;0\d     \$9\.00$", Control("lcdControl").Text)
+        ' Within the tolerance (4) past 5 minutes, still a third of the hour.
+        Consulta("UPDATE bitacora SET sInicio = @p0", Date.Now.AddMinutes(-8).ToString())
+        Tic()
+        Assert.Matches("^00;08;0\d     \$2\.00$", Control("lcdControl").Text)
     End Sub
 
     <Fact>

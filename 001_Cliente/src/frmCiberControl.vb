@@ -18,8 +18,8 @@ Partial Public Class frmCiberControl
         Dim ldblMonto, ldblMinutos As Decimal
         Dim lspnTiempo As TimeSpan
         lspnTiempo = DtFinal.Subtract(dtInicio).Duration
-        ldblMonto = CDec(lspnTiempo.Hours.ToString()) * vgPrecioHora
-        ldblMinutos = CDec(lspnTiempo.Minutes.ToString()) + vgTolerancia
+        ldblMonto = CDec(Int(lspnTiempo.TotalHours).ToString()) * vgPrecioHora
+        ldblMinutos = CDec(lspnTiempo.Minutes.ToString())
         If ldblMinutos <= (5 + vgTolerancia) Then
             ldblMonto = ldblMonto + (vgPrecioHora / 3)
         ElseIf ldblMinutos > (5 + vgTolerancia) And ldblMinutos <= (35 + vgTolerancia) Then
@@ -31,8 +31,8 @@ Partial Public Class frmCiberControl
         End If
 
         'Horas
-        lcdControl.SetText(lspnTiempo.Hours.ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Minutes.ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Seconds.ToString().PadLeft(2, "0"c) & Format(CStr(ldblMonto), "Currency").PadLeft(10, " "))
-        lcdControl.Text = lspnTiempo.Hours.ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Minutes.ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Seconds.ToString().PadLeft(2, "0"c) & Format(CStr(ldblMonto), "Currency").PadLeft(10, " ")
+        lcdControl.SetText(Int(lspnTiempo.TotalHours).ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Minutes.ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Seconds.ToString().PadLeft(2, "0"c) & Format(CStr(ldblMonto), "Currency").PadLeft(10, " "))
+        lcdControl.Text = Int(lspnTiempo.TotalHours).ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Minutes.ToString().PadLeft(2, "0"c) & ";" & lspnTiempo.Seconds.ToString().PadLeft(2, "0"c) & Format(CStr(ldblMonto), "Currency").PadLeft(10, " ")
 
     End Sub
 
@@ -89,7 +89,7 @@ Errores:
 
         Exit Sub
 Errores:
-        Desbloquea()
+        DesbloqueaMouse()
         MsgBox(Err.Number & ": " & Err.Description & vbCrLf & "Desbloquea", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "CiberCafe 2k4")
 
     End Sub
@@ -258,7 +258,7 @@ Errores:
                 'Sesion Iniciada Correctamente por lo tanto COBRA
                 'Usuario y Password Correctos
 
-                vgID = vgFecha.ToString & "*" & TimeOfDay.ToLongTimeString.Substring(0, (TimeOfDay.ToLongTimeString.Length - 5))
+                vgID = vgNombre_Equipo & "*" & vgFecha.ToString & "*" & TimeOfDay.ToLongTimeString.Substring(0, (TimeOfDay.ToLongTimeString.Length - 5))
 
                 'Graba bitacora
                 dtBitacora = db_Bitacora.DevuelveDataSet("bitacora", "")
@@ -290,9 +290,9 @@ Errores:
                 txtContraseña.Enabled = False
 
                 dtEquipos = db_Equipos.DevuelveDataSet("equipos", "sEquipo='" & vgNombre_Equipo & "'")
-                If dtEquipos.Tables("equipos").Rows.Count < 0 Then
+                If dtEquipos.Tables("equipos").Rows.Count <= 0 Then
                     lcdStatus.SetText("Error crítico 'Iniciar Tiempo'")
-                    vgInicio = CDate("")
+                    vgInicio = CDate("00:00:00")
                     vgUsuario = ""
                     vgID = ""
                     Desbloquea()
