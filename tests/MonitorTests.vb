@@ -47,6 +47,10 @@ Public Class MonitorTests
         otra.AgregaEquipos()
         Assert.Equal(4, Campo(Of ListView)(otra, "lvwEquipos").Items.Count)
         Assert.Equal(4, Campo(Of ImageList)(otra, "imgEquipos").Images.Count)
+        ' The fifth row does not make each refresh rebuild the list and lose the selection.
+        Campo(Of ListView)(otra, "lvwEquipos").Items(1).Selected = True
+        otra.GetType().GetMethod("tmrMonitor_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(otra, {otra, EventArgs.Empty})
+        Assert.Equal("PC2", Campo(Of ListView)(otra, "lvwEquipos").SelectedItems(0).Text)
         otra.Dispose()
     End Sub
 
@@ -66,9 +70,18 @@ Public Class MonitorTests
         Assert.Equal("01;10;00     $9.00", Campo(Of Control)(forma, "lcdMonitor1").Text)
         Assert.True(Campo(Of Control)(forma, "btnCobrar").Enabled)
 
+        ' Nothing selected, the session shown can no longer be charged.
+        Equipos().Items(2).Selected = False
+        Assert.False(Campo(Of Control)(forma, "btnCobrar").Enabled)
+
         Consulta("UPDATE bitacora SET sStatus = 'C' WHERE ID = 'S2'")
         forma.plActualizaEquipos()
         Assert.Equal(2, Equipos().Items(1).ImageIndex)
+
+        ' The machine of the session shown is gone: so is the session from the panel.
+        Consulta("DELETE FROM equipos WHERE sEquipo = 'PC2'")
+        forma.plTraeDatosUsuario(Equipos().Items(1))
+        Assert.Equal({"", ""}, {Campo(Of Label)(forma, "lblUsuario").Text, Declaraciones.vgID})
     End Sub
 
     <Fact>
@@ -93,6 +106,18 @@ Public Class MonitorTests
         Dim equipo As DataRow = Fila("SELECT * FROM equipos WHERE sEquipo = 'PC3'")
         Assert.Equal("L", equipo("cEstado"))
         Assert.Equal("", CStr(equipo("ID")).Trim())
+
+        ' Without Aplicar, the debt grows by the computed charge (20 minutes: $3), not the typed total.
+        Consulta("UPDATE bitacora SET sStatus = 'C', sFin = @p0 WHERE ID = 'S2'", Date.Now.ToString())
+        forma.plActualizaEquipos()
+        Selecciona("PC2")
+        AlAbrir("frmCobro", Sub(cobro)
+                                 Campo(Of TextBox)(cobro, "txtOtroTotal").Text = "7"
+                                 Campo(Of CheckBox)(cobro, "chkDebe").Checked = True
+                                 Pulsa(Campo(Of Control)(cobro, "btnLiquidar"))
+                             End Sub)
+        Pulsa(Campo(Of Control)(forma, "btnCobrar"))
+        Assert.Equal(8D, Fila("SELECT debe FROM usuarios WHERE nick = 'ana'")(0))
     End Sub
 
     <Fact>
@@ -135,6 +160,12 @@ Public Class MonitorTests
         Assert.True(Campo(Of MenuItem)(forma, "MenuItem1").Enabled)
         Campo(Of MenuItem)(forma, "MenuItem1").PerformClick()
         Assert.Equal("U", Fila("SELECT cOrden FROM equipos WHERE sEquipo = 'PC1'")(0))
+
+        ' Still enabled with nothing selected, it orders nothing.
+        Consulta("UPDATE equipos SET cOrden = ' '")
+        Equipos().Items(0).Selected = False
+        Pulsa(Campo(Of Control)(forma, "btnPG"))
+        Assert.Equal(0, Consulta("SELECT * FROM equipos WHERE cOrden = 'U'").Rows.Count)
     End Sub
 
     <Fact>
@@ -181,10 +212,10 @@ Public Class MonitorTests
     End Sub
 
     <Theory>
-    <InlineData(0, "00;00;00     $2.00")>
-    <InlineData(6, "00;06;00     $3.00")>
-    <InlineData(36, "00;36;00     $5.00")>
-    <InlineData(46, "00;46;00     $6.00")>
+    <InlineData(9, "00;09;00     $2.00")>
+    <InlineData(39, "00;39;00     $3.00")>
+    <InlineData(49, "00;49;00     $5.00")>
+    <InlineData(50, "00;50;00     $6.00")>
     <InlineData(80, "01;20;00     $9.00")>
     Public Sub Tarifa_CobraCadaHoraYUnaFraccionPorLosMinutos(ByVal minutos As Integer, ByVal esperado As String)
         Dim inicio As Date = Date.Today

@@ -19,6 +19,8 @@ Public Class DB
         lcConstructor.DataAdapter = DB_dataMySql
 
         DB_dataMySql.Update(prtDataSet, prtTabla)
+        ' Detached, this builder does not add its handler to the next updates of the shared adapter.
+        lcConstructor.DataAdapter = Nothing
         i += 1
 
     End Sub

@@ -26,6 +26,8 @@ Public Class DB
         DB_dataMySql.SelectCommand = vlcomandoen
         cmdbMysql.DataAdapter = DB_dataMySql
         DB_dataMySql.Update(prtDataSet, prtTabla)
+        ' Detached, this builder does not add its handler to the next updates of the shared adapter.
+        cmdbMysql.DataAdapter = Nothing
         contab = contab + 1
     End Sub
     ''' <summary>

@@ -39,8 +39,8 @@ Public Class frmBusca
             txtRepetir.PasswordChar = ""
         Else
             ' The mask character is meant for Wingdings, so font and PasswordChar change together.
-            txtContraseña.Font = New System.Drawing.Font("Wingdings", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-            txtRepetir.Font = New System.Drawing.Font("Wingdings", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            txtContraseña.Font = New System.Drawing.Font("Wingdings", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
+            txtRepetir.Font = New System.Drawing.Font("Wingdings", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
             txtContraseña.PasswordChar = "l"
             txtRepetir.PasswordChar = "l"
         End If

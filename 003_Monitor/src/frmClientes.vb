@@ -97,8 +97,8 @@ Partial Public Class frmClientes
 			txtContraseña.PasswordChar = ""
 			txtRepetir.PasswordChar = ""
 		Else
-			txtContraseña.Font = New Font("Wingdings", 9, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-			txtRepetir.Font = New Font("Wingdings", 9, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+			txtContraseña.Font = New Font("Wingdings", 9, FontStyle.Bold, GraphicsUnit.Point, CType(2, Byte))
+			txtRepetir.Font = New Font("Wingdings", 9, FontStyle.Bold, GraphicsUnit.Point, CType(2, Byte))
 			txtContraseña.PasswordChar = "l"
 			txtRepetir.PasswordChar = "l"
 		End If

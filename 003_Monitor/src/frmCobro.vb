@@ -53,16 +53,15 @@ Public Class frmCobro
         diff = DtFinal.Subtract(dtInicio).Duration()
 
         'calculamos el total a pagar, multiplicando las horas por el precio . . .
-        total = CDec(diff.Hours.ToString) * vgPrecioHora
+        total = CDec(Int(diff.TotalHours).ToString) * vgPrecioHora
         'y sumando los minutos, de acuerdo a una tolerancia en los minutos.
 
-        minutos = CDec(diff.Minutes.ToString) + vgTolerancia
+        minutos = CDec(diff.Minutes.ToString)
         '5 minutos, más la tolerancia, sumale un tercio del costo de una hora
         If minutos <= (5 + vgTolerancia) Then
-            ' Tolerance is added to both sides of each test, so the tiers depend only on raw
-            ' minutes: 0–5 adds a third of the rate, 6–35 a half, 36–45 a half plus a third, 46–59
-            ' a full hour. Even zero minutes adds a third. For example, 1:20 at 30 per hour costs
-            ' 30 + 15 = 45.
+            ' Each tier ends tolerance minutes later: with 4, 0–9 adds a third of the rate, 10–39 a
+            ' half, 40–49 a half plus a third, 50–59 a full hour. Even zero minutes adds a third.
+            ' For example, 1:20 at 30 per hour costs 30 + 15 = 45.
             total = total + (vgPrecioHora / 3)
             '35 minutos, más la tolerancia, sumale un medio del costo de una hora
         ElseIf minutos > (5 + vgTolerancia) And minutos <= (35 + vgTolerancia) Then
@@ -76,11 +75,11 @@ Public Class frmCobro
         End If
 
         'mostramos el total obtenido . . .
-        lcdCobro.SetText(diff.Hours.ToString.PadLeft(2, "0"c) + ";" + _
+        lcdCobro.SetText(Int(diff.TotalHours).ToString.PadLeft(2, "0"c) + ";" + _
                          diff.Minutes.ToString.PadLeft(2, "0"c) + ";" + _
                          diff.Seconds.ToString.PadLeft(2, "0"c) + ";" + _
                          Format(CStr(total), "Currency").PadLeft(10, " "c))
-        lcdCobro.Text = (diff.Hours.ToString.PadLeft(2, "0"c) + ";" + _
+        lcdCobro.Text = (Int(diff.TotalHours).ToString.PadLeft(2, "0"c) + ";" + _
                          diff.Minutes.ToString.PadLeft(2, "0"c) + ";" + _
                          diff.Seconds.ToString.PadLeft(2, "0"c) + ";" + _
                          Format(CStr(total), "Currency").PadLeft(10, " "c))
@@ -114,8 +113,9 @@ Public Class frmCobro
             Registro = dtUsuario.Tables("usuarios").Rows(0)
 
             Registro.BeginEdit()
-            ' Adds the typed total, not the computed one, to the stored debt.
-            Registro.Item("debe") = Registro.Item("debe") + CDec(txtOtroTotal.Text)
+            ' Adds the total charged to the stored debt: the typed one if it is applied, else the
+            ' computed one shown after the time.
+            Registro.Item("debe") = Registro.Item("debe") + If(chkAplicar.Checked, CDec(txtOtroTotal.Text), CDec(lcdCobro.Text.Substring(9)))
             Registro.EndEdit()
 
             db_Usuario.ActualizaDataSet(dtUsuario, "usuarios")

@@ -42,7 +42,8 @@ Public Class frmMonitor
     Private Sub tmrMonitor_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMonitor.Tick
         ' The timer fires every 1000 ms. Each tick re-reads the equipos table, refreshes every
         ' icon and redraws the selected machine.
-        If Not lvwEquipos.Items.Count = db_Equipos.DevuelveDataSet("equipos", "", "").Tables("equipos").Rows.Count Then AgregaEquipos()
+        ' AgregaEquipos lists at most four machines, so more rows than that are no change.
+        If Not lvwEquipos.Items.Count = Math.Min(db_Equipos.DevuelveDataSet("equipos", "", "").Tables("equipos").Rows.Count, 4) Then AgregaEquipos()
         plActualizaEquipos()
         If Not lvwEquipos.SelectedItems.Count = 0 Then
             plTraeDatosUsuario(lvwEquipos.SelectedItems(0))
@@ -86,6 +87,9 @@ Public Class frmMonitor
             GroupBox1.Text = " " & lvwEquipos.SelectedItems(0).Text & " "
             plTraeDatosUsuario(lvwEquipos.SelectedItems(0))
             plMenus(lvwEquipos.SelectedItems(0))
+        Else
+            ' With nothing selected, no session can be charged, cancelled or moved.
+            plMenus(Nothing, True)
         End If
     End Sub
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCancelaCobro.Click
@@ -167,8 +171,9 @@ Public Class frmMonitor
         End If
     End Sub
     Private Sub btnPG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPG.Click, MenuItem1.Click
-        ' Needs a selected machine. plMenus enables this button only for free machines or an empty
-        ' panel.
+        ' plMenus enables this button for free machines and for an empty panel, where no machine is
+        ' selected and there is none to order.
+        If lvwEquipos.SelectedItems.Count = 0 Then Exit Sub
         dtEquipos = db_Equipos.DevuelveDataSet("equipos", "sequipo='" & plEscapa(lvwEquipos.SelectedItems(0).Text) & "'", "")
         Registro = dtEquipos.Tables("equipos").Rows(0)
         Registro.BeginEdit()
@@ -233,6 +238,8 @@ Public Class frmMonitor
             Else
                 Item.Remove()
                 plMenus(Nothing, True)
+                ' No machine holds the session now, so the panel below is cleared.
+                vgID = ""
             End If
 
             dtBitacora = db_Bitacora.DevuelveDataSet("bitacora", "ID='" & plEscapa(vgID) & "'", "")
@@ -290,17 +297,17 @@ Public Class frmMonitor
     End Sub
     ''' <summary>
     ''' Each full hour is billed at vgPrecioHora, then a fraction is added for the leftover minutes.
-    ''' vgTolerancia is added to both sides of every test, so it cancels out: 0-5 minutes add a
-    ''' third, 6-35 a half, 36-45 five sixths, over 45 a full hour. At a price of 30, 1:20 elapsed
-    ''' gives 30 + 15 = 45, and 0:00 already shows 10.
+    ''' vgTolerancia extends every step: with 4, 0-9 minutes add a third, 10-39 a half, 40-49 five
+    ''' sixths, over 49 a full hour. At a price of 30, 1:20 elapsed gives 30 + 15 = 45, and 0:00
+    ''' already shows 10.
     ''' </summary>
     Public Sub plMuestra_Tiempo_Y_Total(ByVal dtInicio As Date, ByVal DtFinal As Date)
         Dim vlTotalHoras As Decimal
         Dim vlsManejaTolerancia As Decimal
         ' Duration makes the span positive, so swapping the two dates gives the same result.
         Dim vldifFechas As TimeSpan = DtFinal.Subtract(dtInicio).Duration
-        vlTotalHoras = vldifFechas.Hours * vgPrecioHora
-        vlsManejaTolerancia = vldifFechas.Minutes + vgTolerancia
+        vlTotalHoras = Int(vldifFechas.TotalHours) * vgPrecioHora
+        vlsManejaTolerancia = vldifFechas.Minutes
         If vlsManejaTolerancia <= 5 + vgTolerancia Then
             vlTotalHoras += vgPrecioHora / 3
         ElseIf vlsManejaTolerancia > 5 + vgTolerancia And vlsManejaTolerancia <= 35 + vgTolerancia Then
@@ -313,8 +320,8 @@ Public Class frmMonitor
         ' The time takes 8 characters (hh;mm;ss) and the amount is padded to 10, which fills the
         ' 18 characters per line set in Load. PadLeft never truncates, so a longer amount runs
         ' past 18.
-        lcdMonitor1.SetText(vldifFechas.Hours.ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Minutes.ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Seconds.ToString.PadLeft(2, "0"c) & Format(CStr(vlTotalHoras), "Currency").PadLeft(10, " "c))
-        lcdMonitor1.Text = vldifFechas.Hours.ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Minutes.ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Seconds.ToString.PadLeft(2, "0"c) & Format(CStr(vlTotalHoras), "Currency").PadLeft(10, " "c)
+        lcdMonitor1.SetText(Int(vldifFechas.TotalHours).ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Minutes.ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Seconds.ToString.PadLeft(2, "0"c) & Format(CStr(vlTotalHoras), "Currency").PadLeft(10, " "c))
+        lcdMonitor1.Text = Int(vldifFechas.TotalHours).ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Minutes.ToString.PadLeft(2, "0"c) & ";" & vldifFechas.Seconds.ToString.PadLeft(2, "0"c) & Format(CStr(vlTotalHoras), "Currency").PadLeft(10, " "c)
     End Sub
 
     Public Sub plCobra()
