@@ -99,9 +99,9 @@ Public Class frmCobro
             Registro = dtBitacora.Tables("bitacora").Rows(0)
 
             Registro.BeginEdit()
-            ' Stores the typed total as ntotal. If the box is unchecked, the log row is not
-            ' written here.
-            Registro.Item("ntotal") = CDec(txtOtroTotal.Text)
+            ' Stores the typed total as ntotal; an emptied box is 0. If the box is unchecked, the
+            ' log row is not written here.
+            Registro.Item("ntotal") = CDec(Val(txtOtroTotal.Text))
             Registro.EndEdit()
 
             db_Bitacora.ActualizaDataSet(dtBitacora, "bitacora")
@@ -115,7 +115,7 @@ Public Class frmCobro
             Registro.BeginEdit()
             ' Adds the total charged to the stored debt: the typed one if it is applied, else the
             ' computed one shown after the time.
-            Registro.Item("debe") = Registro.Item("debe") + If(chkAplicar.Checked, CDec(txtOtroTotal.Text), CDec(lcdCobro.Text.Substring(9)))
+            Registro.Item("debe") = Registro.Item("debe") + If(chkAplicar.Checked, CDec(Val(txtOtroTotal.Text)), CDec(lcdCobro.Text.Substring(9)))
             Registro.EndEdit()
 
             db_Usuario.ActualizaDataSet(dtUsuario, "usuarios")
