@@ -107,8 +107,9 @@ Public Class MonitorTests
         Assert.Equal("L", equipo("cEstado"))
         Assert.Equal("", CStr(equipo("ID")).Trim())
 
-        ' Without Aplicar, the debt grows by the computed charge (20 minutes: $3), not the typed total.
-        Consulta("UPDATE bitacora SET sStatus = 'C', sFin = @p0 WHERE ID = 'S2'", Date.Now.ToString())
+        ' Without Aplicar, the debt grows by the computed charge, not the typed total: 8 minutes,
+        ' within the tolerance, cost a third of the hour ($2).
+        Consulta("UPDATE bitacora SET sStatus = 'C', sFin = @p0 WHERE ID = 'S2'", Date.Now.AddMinutes(-12).ToString())
         forma.plActualizaEquipos()
         Selecciona("PC2")
         AlAbrir("frmCobro", Sub(cobro)
@@ -117,7 +118,7 @@ Public Class MonitorTests
                                  Pulsa(Campo(Of Control)(cobro, "btnLiquidar"))
                              End Sub)
         Pulsa(Campo(Of Control)(forma, "btnCobrar"))
-        Assert.Equal(8D, Fila("SELECT debe FROM usuarios WHERE nick = 'ana'")(0))
+        Assert.Equal(7D, Fila("SELECT debe FROM usuarios WHERE nick = 'ana'")(0))
     End Sub
 
     <Fact>
