@@ -3,6 +3,8 @@ Public Class frmCobro
 
 #Region " defs "
     Public KeyAscii As Decimal
+    ' The charge computed from the session's time, as plMuestra_Tiempo_Y_Total shows it.
+    Private vlTotal As Decimal
 #End Region
 
     Public Sub New()
@@ -75,6 +77,7 @@ Public Class frmCobro
         End If
 
         'mostramos el total obtenido . . .
+        vlTotal = total
         lcdCobro.SetText(Int(diff.TotalHours).ToString.PadLeft(2, "0"c) + ";" + _
                          diff.Minutes.ToString.PadLeft(2, "0"c) + ";" + _
                          diff.Seconds.ToString.PadLeft(2, "0"c) + ";" + _
@@ -114,8 +117,8 @@ Public Class frmCobro
 
             Registro.BeginEdit()
             ' Adds the total charged to the stored debt: the typed one if it is applied, else the
-            ' computed one shown after the time.
-            Registro.Item("debe") = Registro.Item("debe") + If(chkAplicar.Checked, CDec(Val(txtOtroTotal.Text)), CDec(lcdCobro.Text.Substring(9)))
+            ' computed one.
+            Registro.Item("debe") = Registro.Item("debe") + If(chkAplicar.Checked, CDec(Val(txtOtroTotal.Text)), vlTotal)
             Registro.EndEdit()
 
             db_Usuario.ActualizaDataSet(dtUsuario, "usuarios")
