@@ -29,7 +29,7 @@ Partial Class frmBusca
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents txtUsuario As System.Windows.Forms.TextBox
-    Friend WithEvents lblDebeygh As System.Windows.Forms.Label
+    Friend WithEvents lblTituloDebe As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -48,7 +48,7 @@ Partial Class frmBusca
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.txtUsuario = New System.Windows.Forms.TextBox()
-        Me.lblDebeygh = New System.Windows.Forms.Label()
+        Me.lblTituloDebe = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -174,14 +174,14 @@ Partial Class frmBusca
         Me.txtUsuario.TabIndex = 39
         Me.txtUsuario.Text = ""
         '
-        'lblDebeygh
+        'lblTituloDebe
         '
-        Me.lblDebeygh.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.lblDebeygh.Location = New System.Drawing.Point(8, 80)
-        Me.lblDebeygh.Name = "lblDebeygh"
-        Me.lblDebeygh.Size = New System.Drawing.Size(64, 16)
-        Me.lblDebeygh.TabIndex = 52
-        Me.lblDebeygh.Text = "Debe"
+        Me.lblTituloDebe.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.lblTituloDebe.Location = New System.Drawing.Point(8, 80)
+        Me.lblTituloDebe.Name = "lblTituloDebe"
+        Me.lblTituloDebe.Size = New System.Drawing.Size(64, 16)
+        Me.lblTituloDebe.TabIndex = 52
+        Me.lblTituloDebe.Text = "Debe"
         '
         'Label6
         '
@@ -223,7 +223,7 @@ Partial Class frmBusca
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(370, 224)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.CheckBox1, Me.txtUltimo, Me.Label7, Me.txtRepetir, Me.txtContraseña, Me.txtAcumulado, Me.txtDebe, Me.txtEmail, Me.txtNombre, Me.Label5, Me.Label4, Me.txtUsuario, Me.lblDebeygh, Me.Label6, Me.Label3, Me.Label2, Me.Label1})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.CheckBox1, Me.txtUltimo, Me.Label7, Me.txtRepetir, Me.txtContraseña, Me.txtAcumulado, Me.txtDebe, Me.txtEmail, Me.txtNombre, Me.Label5, Me.Label4, Me.txtUsuario, Me.lblTituloDebe, Me.Label6, Me.Label3, Me.Label2, Me.Label1})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmBusca"

@@ -19,7 +19,7 @@ Partial Public Class frmClientes
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents lblDebeygh As System.Windows.Forms.Label
+    Friend WithEvents lblTituloDebe As System.Windows.Forms.Label
     Friend WithEvents txtUsuario As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
@@ -74,7 +74,7 @@ Partial Public Class frmClientes
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
         Me.txtUsuario = New System.Windows.Forms.TextBox
-        Me.lblDebeygh = New System.Windows.Forms.Label
+        Me.lblTituloDebe = New System.Windows.Forms.Label
         Me.Label6 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -119,7 +119,7 @@ Partial Public Class frmClientes
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.txtUsuario)
-        Me.GroupBox1.Controls.Add(Me.lblDebeygh)
+        Me.GroupBox1.Controls.Add(Me.lblTituloDebe)
         Me.GroupBox1.Controls.Add(Me.Label6)
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.Label2)
@@ -281,14 +281,14 @@ Partial Public Class frmClientes
         Me.txtUsuario.TabIndex = 0
         Me.txtUsuario.Text = ""
         '
-        'lblDebeygh
+        'lblTituloDebe
         '
-        Me.lblDebeygh.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.lblDebeygh.Location = New System.Drawing.Point(8, 88)
-        Me.lblDebeygh.Name = "lblDebeygh"
-        Me.lblDebeygh.Size = New System.Drawing.Size(64, 16)
-        Me.lblDebeygh.TabIndex = 28
-        Me.lblDebeygh.Text = "Debe"
+        Me.lblTituloDebe.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.lblTituloDebe.Location = New System.Drawing.Point(8, 88)
+        Me.lblTituloDebe.Name = "lblTituloDebe"
+        Me.lblTituloDebe.Size = New System.Drawing.Size(64, 16)
+        Me.lblTituloDebe.TabIndex = 28
+        Me.lblTituloDebe.Text = "Debe"
         '
         'Label6
         '

@@ -19,7 +19,7 @@ Partial Class frmCobro
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lcdCobro As MatrixLib.MatrixControl
-    Friend WithEvents lblDebeygh As System.Windows.Forms.Label
+    Friend WithEvents lblTituloDebe As System.Windows.Forms.Label
     Friend WithEvents lblDebe As System.Windows.Forms.Label
     Friend WithEvents chkAplicar As System.Windows.Forms.CheckBox
     Friend WithEvents chkDebe As System.Windows.Forms.CheckBox
@@ -36,7 +36,7 @@ Partial Class frmCobro
         Me.btnCancelar = New mkccontrols.windows.forms.control.mkc_Button
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.lblEmail = New System.Windows.Forms.Label
-        Me.lblDebeygh = New System.Windows.Forms.Label
+        Me.lblTituloDebe = New System.Windows.Forms.Label
         Me.lblDebe = New System.Windows.Forms.Label
         Me.lblUsuario = New System.Windows.Forms.Label
         Me.lblNombre = New System.Windows.Forms.Label
@@ -87,7 +87,7 @@ Partial Class frmCobro
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.lblEmail)
-        Me.GroupBox1.Controls.Add(Me.lblDebeygh)
+        Me.GroupBox1.Controls.Add(Me.lblTituloDebe)
         Me.GroupBox1.Controls.Add(Me.lblDebe)
         Me.GroupBox1.Controls.Add(Me.lblUsuario)
         Me.GroupBox1.Controls.Add(Me.lblNombre)
@@ -114,14 +114,14 @@ Partial Class frmCobro
         Me.lblEmail.TabIndex = 22
         Me.lblEmail.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'lblDebeygh
+        'lblTituloDebe
         '
-        Me.lblDebeygh.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.lblDebeygh.Location = New System.Drawing.Point(8, 88)
-        Me.lblDebeygh.Name = "lblDebeygh"
-        Me.lblDebeygh.Size = New System.Drawing.Size(64, 16)
-        Me.lblDebeygh.TabIndex = 23
-        Me.lblDebeygh.Text = "Debe"
+        Me.lblTituloDebe.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.lblTituloDebe.Location = New System.Drawing.Point(8, 88)
+        Me.lblTituloDebe.Name = "lblTituloDebe"
+        Me.lblTituloDebe.Size = New System.Drawing.Size(64, 16)
+        Me.lblTituloDebe.TabIndex = 23
+        Me.lblTituloDebe.Text = "Debe"
         '
         'lblDebe
         '
