@@ -303,18 +303,18 @@ Public Class frmMonitor
     ''' </summary>
     Public Sub plMuestra_Tiempo_Y_Total(ByVal dtInicio As Date, ByVal DtFinal As Date)
         Dim vlTotalHoras As Decimal
-        Dim vlsManejaTolerancia As Decimal
+        Dim vlMinutos As Decimal
         ' Duration makes the span positive, so swapping the two dates gives the same result.
         Dim vldifFechas As TimeSpan = DtFinal.Subtract(dtInicio).Duration
         vlTotalHoras = Int(vldifFechas.TotalHours) * vgPrecioHora
-        vlsManejaTolerancia = vldifFechas.Minutes
-        If vlsManejaTolerancia <= 5 + vgTolerancia Then
+        vlMinutos = vldifFechas.Minutes
+        If vlMinutos <= 5 + vgTolerancia Then
             vlTotalHoras += vgPrecioHora / 3
-        ElseIf vlsManejaTolerancia > 5 + vgTolerancia And vlsManejaTolerancia <= 35 + vgTolerancia Then
+        ElseIf vlMinutos > 5 + vgTolerancia And vlMinutos <= 35 + vgTolerancia Then
             vlTotalHoras += vgPrecioHora / 2
-        ElseIf vlsManejaTolerancia > 35 + vgTolerancia And vlsManejaTolerancia <= 45 + vgTolerancia Then
+        ElseIf vlMinutos > 35 + vgTolerancia And vlMinutos <= 45 + vgTolerancia Then
             vlTotalHoras += (vgPrecioHora / 2) + (vgPrecioHora / 3)
-        ElseIf vlsManejaTolerancia > 45 + vgTolerancia Then
+        ElseIf vlMinutos > 45 + vgTolerancia Then
             vlTotalHoras += vgPrecioHora
         End If
         ' The time takes 8 characters (hh;mm;ss) and the amount is padded to 10, which fills the
