@@ -36,7 +36,7 @@ Module ModuloConfigurador
             SaveSetting("CiberControl 2k5", "Configuración", "Login", vgLogin)
             SaveSetting("CiberControl 2k5", "Configuración", "Password", vgPassword)
         Catch objError As MySqlException
-            MessageBox.Show(objError.Message.ToString, "Cibercontrol 2k5")
+            MessageBox.Show(objError.Message, "Cibercontrol 2k5")
             bconexionExitosa = False
         End Try
         '

@@ -62,7 +62,7 @@ Module Declaraciones
 
         Catch ex As MySqlException
 
-            MessageBox.Show(ex.Message.ToString & vbCrLf & "Verifique datos del servidor y Reinicie CiberControl 2k5", "Cibercontrol 2k5")
+            MessageBox.Show(ex.Message & vbCrLf & "Verifique datos del servidor y Reinicie CiberControl 2k5", "Cibercontrol 2k5")
 
             Dim Frm As New Configurador.frmConfigurador
             Frm.ShowDialog()
